@@ -26,6 +26,6 @@ Public MustInherit Class AddressBookFormPage
     End Function
 
     Protected Shared Function BackLink(text As String) As HyperLink
-        Return New HyperLink With {.Text = text, .CssClass = "stLink", .NavigateUrl = "~/addressbook/default.aspx"}
+        Return New HyperLink With {.Text = text, .CssClass = "stLink", .NavigateUrl = "default.aspx"}
     End Function
 End Class

@@ -53,10 +53,9 @@ Public Class addressbook_default
         ElseIf contact("EmailAddress") = "" Then
             RadAjaxManager1.Alert("This contact has no email address to send the Self Destruct Passphrase to.")
         Else
-            Using client As New Net.Mail.SmtpClient, message As New Net.Mail.MailMessage
-                message.To.Add(contact("EmailAddress"))
-                message.Subject = "Your Self Destruct Passphrase"
-                message.Body = "Your Self Destruct Passphrase is: " & passphrase
+            Dim settings = CType(ConfigurationManager.GetSection("system.net/mailSettings/smtp"), Net.Configuration.SmtpSection)
+            Using client As New Net.Mail.SmtpClient With {.DeliveryMethod = settings.DeliveryMethod, .PickupDirectoryLocation = settings.SpecifiedPickupDirectory.PickupDirectoryLocation},
+                  message As New Net.Mail.MailMessage(settings.From, contact("EmailAddress"), "Your Self Destruct Passphrase", "Your Self Destruct Passphrase is: " & passphrase)
                 client.Send(message)
             End Using
             RadAjaxManager1.Alert("The Self Destruct Passphrase was emailed to " & contact("FullName") & ".")
