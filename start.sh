@@ -11,7 +11,7 @@ PGPASSWORD=addressbook psql -h 127.0.0.1 -U addressbook -d addressbook -q -f src
 dotnet build src/App.vbproj
 mkdir -p /tmp/addressbook-mail run
 pkill -f fastcgi-mono-server4 || true
-[ ! -f run/nginx.pid ] || nginx -p "$PWD/" -c nginx.conf -s stop || true
+pkill -f "nginx -p .* -c nginx.conf" && sleep 1 || true
 nohup fastcgi-mono-server4 /applications=/:"$PWD"/src/ /socket=tcp:127.0.0.1:9001 > run/fastcgi.log 2>&1 &
 nginx -p "$PWD/" -c nginx.conf
 for i in $(seq 60); do curl -sf -o /dev/null http://127.0.0.1:8080/addressbook/default.aspx && break; sleep 2; done
