@@ -124,10 +124,10 @@ Namespace Telerik.Web.UI
                 Dim expressions = MasterTableView.SortExpressions.Expressions
                 Dim current = expressions.FirstOrDefault()
                 expressions.Clear()
-                If current <> parts(1) & " ASC" AndAlso current <> parts(1) & " DESC" Then
-                    expressions.Add(parts(1) & " ASC")
-                ElseIf current = parts(1) & " ASC" Then
+                If current = parts(1) & " ASC" Then
                     expressions.Add(parts(1) & " DESC")
+                ElseIf current <> parts(1) & " DESC" Then
+                    expressions.Add(parts(1) & " ASC")
                 End If
             End If
             Rebind()
