@@ -10,9 +10,11 @@ sql() { su postgres -c "psql -tAc \"$1\""; }
 PGPASSWORD=addressbook psql -h 127.0.0.1 -U addressbook -d addressbook -q -f src/App_Data/schema.sql
 dotnet build src/App.vbproj
 mkdir -p /tmp/addressbook-mail run
-pkill -f fastcgi-mono-server4 || true
-pkill -f "nginx -p .* -c nginx.conf" && sleep 1 || true
+for pidfile in run/fastcgi.pid run/nginx.pid; do
+    [ -f $pidfile ] && pid=$(cat $pidfile) && kill "$pid" 2>/dev/null && while kill -0 "$pid" 2>/dev/null; do sleep 0.2; done
+done
 nohup fastcgi-mono-server4 /applications=/:"$PWD"/src/ /socket=tcp:127.0.0.1:9001 > run/fastcgi.log 2>&1 &
+echo $! > run/fastcgi.pid
 nginx -p "$PWD/" -c nginx.conf
 for i in $(seq 60); do curl -sf -o /dev/null http://127.0.0.1:8080/addressbook/default.aspx && break; sleep 2; done
 echo "The address book is at http://127.0.0.1:8080/addressbook/default.aspx"
