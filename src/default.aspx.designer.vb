@@ -909,7 +909,7 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control23(ByVal __ctrl As Telerik.Web.UI.GridTableView)
             __ctrl.DataKeyNames = New String() {"AddressBookID", "Passphrase"}
-            __ctrl.ClientDataKeyNames = New String() {"AddressBookID", "Passphrase"}
+            __ctrl.ClientDataKeyNames = New String() {"AddressBookID"}
             __ctrl.PagerStyle.Mode = Telerik.Web.UI.GridPagerMode.Advanced
             Me.__BuildControl__control24(__ctrl.Columns)
         End Sub
