@@ -631,7 +631,7 @@ Namespace ASP
             Dim __ctrl As New Telerik.Web.UI.GridTemplateColumn()
             __ctrl.ItemTemplate = New CompiledBindableTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control46), Nothing)
             __ctrl.DataField = "EmailAddress"
-            __ctrl.UniqueName = "DescEmailAddressription"
+            __ctrl.UniqueName = "EmailAddress"
             __ctrl.SortExpression = "EmailAddress"
             __ctrl.HeaderText = "Email Address"
             __ctrl.FilterControlWidth = New Unit(200.0R, UnitType.Pixel)

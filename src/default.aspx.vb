@@ -3,7 +3,7 @@ Public Class addressbook_default
     Inherits System.Web.UI.Page
 
     ' The grid columns whose filter texts a saved layout keeps.
-    Private Shared ReadOnly FilterColumns As String() = {"FullName", "DescEmailAddressription", "Company"}
+    Private Shared ReadOnly FilterColumns As String() = {"FullName", "EmailAddress", "Company"}
 
     Protected litHead As Literal
     Protected Head1 As HtmlHead
